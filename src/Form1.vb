@@ -206,7 +206,7 @@ j1:
             Catch ex As Exception
                 ' When a failure happens at the last position, the folder dialog opens. The loop
                 ' then wraps to position 0 and keeps trying.
-                If Count = Max - 1 Then
+                If Count >= Max - 1 Then
                     MessageBox.Show(Me, "１枚も読み取れませんでした。" & vbCrLf & "フォルダを換えてください。",
                                     "PhotoFrame", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                     btnSetting.PerformClick()
