@@ -10,6 +10,7 @@
 #define _GNU_SOURCE
 #include <dlfcn.h>
 #include <stdlib.h>
+#include <string.h>
 #include <pango/pangofc-fontmap.h>
 
 /* libgdiplus 6.1's GpFontCollection (src/fontcollection-private.h) */
@@ -53,7 +54,10 @@ FcBool FcConfigAppFontAddFile(FcConfig *config, const FcChar8 *file)
 void FcConfigDestroy(FcConfig *config)
 {
     void (*real)(FcConfig *) = dlsym(RTLD_NEXT, "FcConfigDestroy");
-    closing_map = map_of(config);
+    Dl_info caller;
+    if (dladdr(__builtin_return_address(0), &caller) && caller.dli_sname &&
+        strcmp(caller.dli_sname, "GdipDeletePrivateFontCollection") == 0)
+        closing_map = map_of(config);
     real(config);  /* the font map holds a reference of its own */
 }
 

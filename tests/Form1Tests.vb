@@ -10,6 +10,7 @@ Public Class Form1Tests
 
         For Each button In {frame.BtnBack, frame.btnSetting, frame.btnEnd}
             Assert.Equal("Mark", button.Font.FontFamily.Name)
+            button.Refresh()
         Next
         AssertShows(PhotoAt(frame, CInt(Field(frame, "Count"))), frame.PictureBox2.Image)
         Assert.Equal(4, CInt(Field(frame, "Max")))
