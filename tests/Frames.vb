@@ -117,6 +117,7 @@ Module Frames
                                            timer.Dispose()
                                            seen(box.Text)
                                            box.Close()
+                                           box.Dispose() ' left to its finalizer, it lays out its owner after GDI+ has shut down
                                            Exit For
                                        End If
                                    Next
