@@ -9,6 +9,7 @@ Partial Class Form1
             If disposing AndAlso components IsNot Nothing Then
                 components.Dispose()
             End If
+            If disposing Then FontKind?.Dispose()  'Resource Releaese
         Finally
             MyBase.Dispose(disposing)
         End Try

@@ -31,6 +31,7 @@ Public Class Form1
     Private Max As Integer                                  'Number of Max Pictures
     Private Playing As Boolean = True                       'On Playing
     Private mousePoint As Point                             'for Moving
+    Private FontKind As Drawing.Text.PrivateFontCollection  'Buttons' font, released with the form
 
     Private Sub Form1_Load(sender As Object, e As EventArgs) Handles Me.Load
         Dim fFont As System.Drawing.Font
@@ -66,13 +67,12 @@ Public Class Form1
             IsTopMost = My.Settings.IsTopMost
         End If
 
-        Dim FontKind = New Drawing.Text.PrivateFontCollection
+        FontKind = New Drawing.Text.PrivateFontCollection
         FontKind.AddFontFile(Application.StartupPath & "\Parts\Mark.ttf")
         fFont = New Drawing.Font(FontKind.Families(0), 15)
         BtnBack.Font = fFont
         Me.btnSetting.Font = fFont
         Me.btnEnd.Font = fFont
-        FontKind.Dispose()  'Resource Releaese
 
         '起動位置画面の右下
         h = Screen.PrimaryScreen.Bounds.Height

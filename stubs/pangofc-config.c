@@ -3,23 +3,15 @@
  * - libgdiplus hands a new collection's FcConfig to a new Pango font map before any file is added,
  *   and the map keeps the empty font list it read then. This library remembers which map each
  *   FcConfig went to, and after FcConfigAppFontAddFile adds a file to that config, tells the map
- *   that its config changed.
- * - Fonts made from a collection keep a pointer to it, and libgdiplus frees it when the collection
- *   is disposed, though the fonts are still in use. This library keeps such a collection and its
- *   font map alive instead. */
+ *   that its config changed. */
 #define _GNU_SOURCE
 #include <dlfcn.h>
 #include <stdlib.h>
-#include <string.h>
 #include <pango/pangofc-fontmap.h>
-
-/* libgdiplus 6.1's GpFontCollection (src/fontcollection-private.h) */
-struct font_collection { FcFontSet *fontset; FcConfig *config; PangoFontMap *pango_font_map; };
 
 struct config_map { FcConfig *config; PangoFcFontMap *map; struct config_map *next; };
 
 static struct config_map *config_maps;
-static __thread PangoFcFontMap *closing_map;  /* the map of the collection being deleted */
 
 static PangoFcFontMap *map_of(FcConfig *config)
 {
@@ -48,26 +40,4 @@ FcBool FcConfigAppFontAddFile(FcConfig *config, const FcChar8 *file)
     if (map)
         pango_fc_font_map_config_changed(map);
     return added;
-}
-
-/* GdipDeletePrivateFontCollection destroys the collection's config, then frees the collection. */
-void FcConfigDestroy(FcConfig *config)
-{
-    void (*real)(FcConfig *) = dlsym(RTLD_NEXT, "FcConfigDestroy");
-    Dl_info caller;
-    if (dladdr(__builtin_return_address(0), &caller) && caller.dli_sname &&
-        strcmp(caller.dli_sname, "GdipDeletePrivateFontCollection") == 0)
-        closing_map = map_of(config);
-    real(config);  /* the font map holds a reference of its own */
-}
-
-void GdipFree(void *ptr)
-{
-    if (closing_map) {
-        ((struct font_collection *)ptr)->pango_font_map = PANGO_FONT_MAP(closing_map);
-        closing_map = NULL;
-        return;
-    }
-    void (*real)(void *) = dlsym(RTLD_NEXT, "GdipFree");
-    real(ptr);
 }
