@@ -263,6 +263,7 @@ j1:
         Loop Until Not image Is Nothing
 
         LastPhoto = GetMiniSizeImage(image)         'Read Image
+        image.Dispose()
         fadeoutLastPhoto = True
         LastPhotoAlphaPercent = 100
         ' The next candidate is the position after Count, wrapping past the end. Unreadable files
@@ -280,6 +281,7 @@ j1:
         Loop
 
         NextPhoto = GetMiniSizeImage(image)          'NextPhoto
+        image.Dispose()
         fadeinNextPhoto = True
         NextPhotoAlphaPercent = 0
         Timer2.Start()                               'Start slide Image
@@ -363,6 +365,7 @@ j1:
 
     Private Sub Timer2_Tick(sender As Object, e As EventArgs) Handles Timer2.Tick
 
+        Dim shown() As Image = {PictureBox1.Image, PictureBox2.Image}  'Replaced below, then released
         Dim img As New System.Drawing.Bitmap(picW, picH)  'キャンバス
         Dim g As Graphics = Graphics.FromImage(img)
         ' Each tick redraws both photos centred on fresh 300×200 canvases.
@@ -382,6 +385,7 @@ j1:
 
         ' Converts percent to the 0–1 alpha factor that CreateTranslucentImage expects.
         Dim tmp As Image = CreateTranslucentImage(img, LastPhotoAlphaPercent * 0.01F)
+        img.Dispose()
         PictureBox1.Image = tmp
 
         Dim img2 As New System.Drawing.Bitmap(picW, picH)  'キャンバス
@@ -400,11 +404,15 @@ j1:
         End If
 
         Dim tmp2 As Image = CreateTranslucentImage(img2, NextPhotoAlphaPercent * 0.01F)
+        img2.Dispose()
         PictureBox2.Image = tmp2
 
         ' Once fully faded in, the incoming photo is also placed on PictureBox1, so both boxes
         ' show the same picture.
-        If NextPhotoAlphaPercent >= 100 Then PictureBox1.Image = tmp2
+        If NextPhotoAlphaPercent >= 100 Then PictureBox1.Image = tmp2 : tmp.Dispose()
+        For Each old As Image In shown
+            old?.Dispose()
+        Next
 
     End Sub
 

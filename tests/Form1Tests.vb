@@ -27,10 +27,12 @@ Public Class Form1Tests
     Sub TickCrossfadesToTheNextPhotoOnBothBoxes()
         SaveSettings(PhotoFolder(Color.Red, Color.Lime, Color.Blue), 10000, Color.Black, False)
         Dim frame = Start()
+        Dim started = frame.PictureBox2.Image
         Tick(frame)
         PumpUntil(Function() frame.PictureBox1.Image Is frame.PictureBox2.Image)
         AssertShows(PhotoAt(frame, 1), frame.PictureBox2.Image)
         Assert.Equal(1, CInt(Field(frame, "Count")))
+        Assert.Throws(Of ArgumentException)(Function() started.Width) ' released once replaced
         frame.Close()
     End Sub
 
