@@ -284,6 +284,7 @@ j1:
         image.Dispose()
         fadeinNextPhoto = True
         NextPhotoAlphaPercent = 0
+        PictureBox2.BackColor = Color.Transparent    'Back may have made it opaque
         Timer2.Start()                               'Start slide Image
 
         ' Advancing Count here makes the next tick's outgoing photo the position after this one.
@@ -294,7 +295,8 @@ j1:
     End Sub
 
     ''' <summary>
-    ''' Steps back one position. At position 0 it does nothing, and it never wraps to the end.
+    ''' Steps back one position. At position 0 it does nothing, and it never wraps to the end. An
+    ''' unreadable photo there is not shown: the position stays and only Timer1 restarts.
     ''' </summary>
     Private Sub BtnBack_Click(sender As Object, e As EventArgs) Handles BtnBack.Click
         '「戻る」ボタンを追加（１枚のみ）
@@ -317,7 +319,13 @@ j1:
         Dim g As Graphics = Graphics.FromImage(img)
         Dim image As Image = Nothing
 
-        image = Drawing.Image.FromFile(Photo(Odr(Count)))  'Read Imagex
+        Try
+            image = Drawing.Image.FromFile(Photo(Odr(Count)))  'Read Imagex
+        Catch ex As Exception
+            Count += 1                              'Unreadable: stay, and the show goes on
+            Timer1.Start()
+            Exit Sub
+        End Try
         Dim NowPhoto As Image = GetMiniSizeImage(image)        'Read Image
 
         miniCanvasWidth = (picW - NowPhoto.Width) \ 2

@@ -57,6 +57,15 @@ Public Class Form1Tests
         frame.BtnBack.PerformClick()
         Assert.Equal(0, CInt(Field(frame, "Count")))
         Assert.Same(shown, frame.PictureBox2.Image)
+
+        ' The next crossfade shows the outgoing photo through the top box again.
+        Tick(frame)
+        Assert.Equal(Color.Transparent, frame.PictureBox2.BackColor)
+        ' Back to a photo that can't be read stays where it is, and the show goes on.
+        IO.File.WriteAllText(PhotoAt(frame, 0), "not a photo")
+        frame.BtnBack.PerformClick()
+        Assert.Equal(1, CInt(Field(frame, "Count")))
+        Assert.True(frame.Timer1.Enabled)
         frame.Close()
     End Sub
 
