@@ -178,7 +178,7 @@ j1:
 
         Dim di As New System.IO.DirectoryInfo(CurrentFolder)
         Dim FileInfo() As System.IO.FileInfo =
-        di.GetFiles("*.jpg", System.IO.SearchOption.AllDirectories)
+        If(di.Exists, di.GetFiles("*.jpg", System.IO.SearchOption.AllDirectories), {})
 
         Photo.Clear()                           'Clear photo Queue
 
@@ -252,6 +252,7 @@ j1:
     Private Sub PhotoChange(ByVal sender As Object, e As EventArgs)
         '(TimerTick Event) 表示する写真を設定　(Last&Next Photo) Set While Display
         Dim image As Image = Nothing
+        Dim first As Integer = Count                 'A round with no readable file keeps the photo on screen
 
         Do
             Try
@@ -259,6 +260,7 @@ j1:
             Catch ex As Exception
                 Count += 1                           'インデックスを加算
                 If Count > Max - 1 Then Count = 0    '値を調整
+                If Count = first Then Exit Sub
             End Try
         Loop Until Not image Is Nothing
 

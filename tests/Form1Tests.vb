@@ -25,7 +25,8 @@ Public Class Form1Tests
 
     <Fact>
     Sub TickCrossfadesToTheNextPhotoOnBothBoxes()
-        SaveSettings(PhotoFolder(Color.Red, Color.Lime, Color.Blue), 10000, Color.Black, False)
+        Dim folder = PhotoFolder(Color.Red, Color.Lime, Color.Blue)
+        SaveSettings(folder, 10000, Color.Black, False)
         Dim frame = Start()
         Dim started = frame.PictureBox2.Image
         Tick(frame)
@@ -33,6 +34,11 @@ Public Class Form1Tests
         AssertShows(PhotoAt(frame, 1), frame.PictureBox2.Image)
         Assert.Equal(1, CInt(Field(frame, "Count")))
         Assert.Throws(Of ArgumentException)(Function() started.Width) ' released once replaced
+
+        ' With the photos gone, a tick returns and keeps the position.
+        IO.Directory.Delete(folder, True)
+        Assert.True(Task.Run(Sub() Tick(frame)).Wait(10000))
+        Assert.Equal(1, CInt(Field(frame, "Count")))
         frame.Close()
     End Sub
 
@@ -91,9 +97,10 @@ Public Class Form1Tests
         Assert.False(Settings.IsTopMost)
     End Sub
 
-    <Fact>
-    Sub EmptyFolderAsksForAnotherThatStartsTheSlideshow()
-        SaveSettings(NewFolder(), 10000, Color.Black, False)
+    <Theory, InlineData(True), InlineData(False)>
+    Sub EmptyOrMissingFolderAsksForAnotherThatStartsTheSlideshow(exists As Boolean)
+        Dim empty = NewFolder()
+        SaveSettings(If(exists, empty, IO.Path.Combine(empty, "gone")), 10000, Color.Black, False)
         Dim good = PhotoFolder(Color.Red, Color.Lime)
         Dim seen As New List(Of String)
         OnMessageBox(Sub(text) seen.Add("message"))
