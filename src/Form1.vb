@@ -350,8 +350,8 @@ j1:
     End Sub
 
     ''' <summary>
-    ''' Scales by the longer side: landscape to 240 wide, portrait or square to 160 high. Example:
-    ''' 3000×4000 × 0.04 = 120×160.
+    ''' Scales landscape to 240 wide where that stays within the 200 px box height, and the others to
+    ''' 160 high. Example: 3000×4000 × 0.04 = 120×160.
     ''' </summary>
     Private Function GetMiniSizeImage(ByVal Img As Image) As Image
         '小さい画像縮小処理
@@ -359,7 +359,7 @@ j1:
         Dim newWidth As Integer
         Dim newHeight As Integer
 
-        If Img.Width > Img.Height Then
+        If Img.Width * picH > Img.Height * canvasWidth Then
             Ratio = CSng(canvasWidth / Img.Width)
         Else
             Ratio = CSng(canvasHeight / Img.Height)
