@@ -132,8 +132,8 @@ Public Class Form1
             .ForeColor = Color.White
             .BackColor = FrameColor
             ' Centres the label vertically on the button row.
-            Dim aaa As Integer = btnSetting.Location.Y + (btnSetting.Height - LblPhotoFrame.Height) \ 2
-            .Location = New Point(panelmargin, aaa)
+            Dim labelTop As Integer = btnSetting.Location.Y + (btnSetting.Height - LblPhotoFrame.Height) \ 2
+            .Location = New Point(panelmargin, labelTop)
         End With
 
         '画像画面設定
