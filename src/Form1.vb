@@ -218,14 +218,14 @@ j1:
 
         Dim NowPhoto As Image = GetMiniSizeImage(image)        'まず表示する写真を取得
 
-        Dim miniCanvasWidth As Integer, miniCanvasHeight As Integer
+        Dim offsetX As Integer, offsetY As Integer
 
         ' Centres the scaled size in the 300×200 canvas. Example: 4000×3000 scales to 240×180, so
         ' the offset is (30, 10).
-        miniCanvasWidth = (picW - NowPhoto.Width) \ 2
-        miniCanvasHeight = (picH - NowPhoto.Height) \ 2
+        offsetX = (picW - NowPhoto.Width) \ 2
+        offsetY = (picH - NowPhoto.Height) \ 2
         Dim miniRectangle As Rectangle =
-            New Rectangle(miniCanvasWidth, miniCanvasHeight, NowPhoto.Width, NowPhoto.Height)
+            New Rectangle(offsetX, offsetY, NowPhoto.Width, NowPhoto.Height)
 
         ' The full-size image is drawn into the rectangle sized from the scaled copy.
         g.DrawImage(image, miniRectangle)
@@ -303,7 +303,7 @@ j1:
     Private Sub BtnBack_Click(sender As Object, e As EventArgs) Handles BtnBack.Click
         '「戻る」ボタンを追加（１枚のみ）
 
-        Dim miniCanvasWidth As Integer, miniCanvasHeight As Integer
+        Dim offsetX As Integer, offsetY As Integer
 
         '1枚戻し対応
         If Count <> 0 Then Count -= 1 Else Exit Sub
@@ -330,10 +330,10 @@ j1:
         End Try
         Dim NowPhoto As Image = GetMiniSizeImage(image)        'Read Image
 
-        miniCanvasWidth = (picW - NowPhoto.Width) \ 2
-        miniCanvasHeight = (picH - NowPhoto.Height) \ 2
+        offsetX = (picW - NowPhoto.Width) \ 2
+        offsetY = (picH - NowPhoto.Height) \ 2
 
-        Dim miniRectangle As Rectangle = New Rectangle(miniCanvasWidth, miniCanvasHeight, NowPhoto.Width, NowPhoto.Height)
+        Dim miniRectangle As Rectangle = New Rectangle(offsetX, offsetY, NowPhoto.Width, NowPhoto.Height)
         g.DrawImage(image, miniRectangle)
         PictureBox2.Image = img                     'Last Photo
         g.Dispose()                                 'Canvas開放
@@ -379,9 +379,9 @@ j1:
         Dim img As New System.Drawing.Bitmap(picW, picH)  'キャンバス
         Dim g As Graphics = Graphics.FromImage(img)
         ' Each tick redraws both photos centred on fresh 300×200 canvases.
-        Dim Cwidth As Integer = (picW - LastPhoto.Width) \ 2
-        Dim Cheight As Integer = (picH - LastPhoto.Height) \ 2
-        Dim rect As Rectangle = New Rectangle(Cwidth, Cheight, LastPhoto.Width, LastPhoto.Height)
+        Dim offsetX As Integer = (picW - LastPhoto.Width) \ 2
+        Dim offsetY As Integer = (picH - LastPhoto.Height) \ 2
+        Dim rect As Rectangle = New Rectangle(offsetX, offsetY, LastPhoto.Width, LastPhoto.Height)
 
         g.DrawImage(LastPhoto, rect)
         g.Dispose()                                     'Last Photo Canvas
@@ -401,9 +401,9 @@ j1:
         Dim img2 As New System.Drawing.Bitmap(picW, picH)  'キャンバス
         Dim g2 As Graphics = Graphics.FromImage(img2)
 
-        Cwidth = (picW - NextPhoto.Width) \ 2
-        Cheight = (picH - NextPhoto.Height) \ 2
-        Dim rect2 As Rectangle = New Rectangle(Cwidth, Cheight, NextPhoto.Width, NextPhoto.Height)
+        offsetX = (picW - NextPhoto.Width) \ 2
+        offsetY = (picH - NextPhoto.Height) \ 2
+        Dim rect2 As Rectangle = New Rectangle(offsetX, offsetY, NextPhoto.Width, NextPhoto.Height)
 
         g2.DrawImage(NextPhoto, rect2)
         g2.Dispose()                                    'Next Photo Canvas
