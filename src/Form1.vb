@@ -48,8 +48,7 @@ Public Class Form1
         If FirstTime Then
             Dialog1.rbTenS.Checked = True           'Setting of Default frame Color
             Dialog1.rbBlack.Checked = True
-            Dim td As DialogResult = Dialog1.ShowDialog(Me)
-            If td = Windows.Forms.DialogResult.OK Then
+            If Dialog1.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
                 SetPhotoFrame()                      'Null String(Result of ShowDIalog) Prevention
                 CurrentFolder = TargetFolder
                 FirstTime = False
@@ -174,8 +173,6 @@ j1:
     ''' </summary>
     Public Sub Main()                   'Folder変更対応(メイン処理）
 
-        Dim fullPath As String
-
         Dim di As New System.IO.DirectoryInfo(CurrentFolder)
         Dim FileInfo() As System.IO.FileInfo =
         If(di.Exists, di.GetFiles("*.jpg", System.IO.SearchOption.AllDirectories), {})
@@ -183,8 +180,7 @@ j1:
         Photo.Clear()                           'Clear photo Queue
 
         For Each f As System.IO.FileInfo In FileInfo
-            fullPath = (f.FullName)
-            Photo.Add(fullPath)                  'Listに追加(Fullpath)
+            Photo.Add(f.FullName)                'Listに追加(Fullpath)
         Next
 
         Max = Photo.Count                       '写真の数を設定
@@ -475,8 +471,7 @@ j1:
         Timer1.Stop()
         Timer2.Stop()
 
-        Dim td As DialogResult = Dialog1.ShowDialog(Me)
-        If td = Windows.Forms.DialogResult.OK Then
+        If Dialog1.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
 
             SetPhotoFrame()
 
@@ -529,7 +524,7 @@ j1:
     Private Sub PictureBox2_DoubleClick(sender As Object, e As EventArgs) Handles PictureBox2.DoubleClick
         ' Count normally points at the photo on screen, because each tick advances it past the one
         ' that faded out.
-        Dim p As System.Diagnostics.Process = System.Diagnostics.Process.Start(Photo(Odr(Count)))
+        System.Diagnostics.Process.Start(Photo(Odr(Count)))
     End Sub
 
     Private Sub バージョン情報ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles バージョン情報ToolStripMenuItem.Click
@@ -588,6 +583,6 @@ j1:
 
     Private Sub 操作説明ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 操作説明ToolStripMenuItem.Click
         Dim pdfPath As String = Application.StartupPath & "\Parts\PhotoFrame操作説明書.pdf"
-        Dim p As System.Diagnostics.Process = System.Diagnostics.Process.Start(pdfPath)
+        System.Diagnostics.Process.Start(pdfPath)
     End Sub
 End Class
