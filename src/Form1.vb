@@ -56,7 +56,7 @@ Public Class Form1
                 My.Settings.Save()
                 Call Main()                         'Load & Slide Show
             Else
-                GoTo j1
+                GoTo Cancelled
             End If
         Else
             CurrentFolder = My.Settings.CurrentFolder
@@ -163,7 +163,7 @@ Public Class Form1
 
         Exit Sub
 
-j1:
+Cancelled:
         Me.Close()
     End Sub
 
