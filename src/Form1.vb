@@ -36,7 +36,7 @@ Public Class Form1
     Private Sub Form1_Load(sender As Object, e As EventArgs) Handles Me.Load
         Dim fFont As System.Drawing.Font
         Dim w As Integer, h As Integer
-        Dim l As Integer
+        Dim BtnTop As Integer
         Dim panelmargin As Integer
         Dim BtnMargin As Integer
         Dim WinBtnSize As Integer
@@ -86,7 +86,7 @@ Public Class Form1
         'Windows Buttons
         WinBtnSize = 28
         panelmargin = 25
-        l = 240
+        BtnTop = 240
         BtnMargin = 36
 
         With BtnBack                '追加した戻る一枚
@@ -97,7 +97,7 @@ Public Class Form1
             .BackColor = FrameColor
             ' Button x positions are 25 + 5.5×36 = 223, 259 and 295. With 28 px buttons that
             ' leaves an 8 px gap between them.
-            .Location = New Point(panelmargin + CInt(5.5 * BtnMargin), l)
+            .Location = New Point(panelmargin + CInt(5.5 * BtnMargin), BtnTop)
             .FlatAppearance.BorderColor = Color.DimGray
             .TabStop = False
         End With
@@ -108,7 +108,7 @@ Public Class Form1
             .Text = "A"
             .ForeColor = Color.White
             .BackColor = FrameColor
-            .Location = New Point(panelmargin + CInt(6.5 * BtnMargin), l)
+            .Location = New Point(panelmargin + CInt(6.5 * BtnMargin), BtnTop)
             .FlatAppearance.BorderColor = Color.DimGray
             .TabStop = False
         End With
@@ -119,7 +119,7 @@ Public Class Form1
             .Text = "F"
             .ForeColor = Color.Lime
             .BackColor = FrameColor
-            .Location = New Point(panelmargin + CInt(7.5 * BtnMargin), l)
+            .Location = New Point(panelmargin + CInt(7.5 * BtnMargin), BtnTop)
             .FlatAppearance.BorderColor = Color.DimGray
             .TabStop = False
         End With
